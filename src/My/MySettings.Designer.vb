@@ -42,4 +42,14 @@ Namespace My
             End Get
         End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+
+        Friend ReadOnly Property Settings() As Global.Sequential_number.My.MySettings
+            Get
+                Return Global.Sequential_number.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
