@@ -449,7 +449,8 @@ Public Class Form1
         dblRamdaX = (dblEndX - dblX) / dblBunkatsu
         dblRamdaY = (dblEndY - dblY) / dblBunkatsu
 
-        For lngCnt As Long = 1 To lngMaxCount
+        ' One label a split; the count spinner is disabled in this mode.
+        For lngCnt As Long = 1 To CLng(dblBunkatsu)
 
             strS_Words = CStr(dblStartValue + dblDelta * lngCnt)
 

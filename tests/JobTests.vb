@@ -87,12 +87,14 @@ Public Class JobTests
 
     <Fact>
     Public Sub Two_point_run_steps_by_the_span_over_the_split()
-        Start("2", JwcTemp, Setting)
+        ' Split 3 with the disabled count spinner at 5: one label a split, the last on hp2.
+        Start("2", JwcTemp, Setting.Remove(Setting.Length - 3) & "5" & vbCrLf)
         Press("実　行")
         AssertEnds()
 
         ' (hp2 - hp1) / 3 = (100, 100), starting one step past hp1.
         Dim strLines() As String = ReadOut("temp.txt")
+        Assert.Equal(9, strLines.Length)
         Assert.Equal({"ch 200 300", "ch 300 400", "ch 400 500"},
                      {strLines(2).Substring(0, 10), strLines(5).Substring(0, 10), strLines(8).Substring(0, 10)})
     End Sub
