@@ -383,13 +383,13 @@ Public Class Form1
         ' Example: base 5, increment 2 gives 5, 7, 9.
         dblStartValue = Val(TextBox2.Text) - dblDelta
 
-        lngMaxCount = CLng(Val(NumericUpDown2.Value))
+        lngMaxCount = CLng(NumericUpDown2.Value)
 
         strS_Words = TextBox1.Text
 
         strE_Words = TextBox3.Text
 
-        dblBunkatsu = Val(NumericUpDown1.Value)
+        dblBunkatsu = NumericUpDown1.Value
 
     End Sub
 
