@@ -231,7 +231,6 @@ Public Class Form1
 
     Private Sub Load_Setting()
 
-        Dim T_data As String
         Dim KIHON_IN As Integer
 
         With Me
@@ -242,17 +241,17 @@ Public Class Form1
                 ' A shorter file stops with EndOfStreamException and leaves the remaining controls
                 ' at their designer values. An index outside a list, or a spinner value outside
                 ' 2-100, throws and is reported, and the rest is not loaded.
-                T_data = LineInput(KIHON_IN) : TextBox1.Text = T_data
-                T_data = LineInput(KIHON_IN) : TextBox2.Text = T_data
-                T_data = LineInput(KIHON_IN) : TextBox3.Text = T_data
-                T_data = LineInput(KIHON_IN) : TextBox4.Text = T_data
-                T_data = LineInput(KIHON_IN) : TextBox5.Text = T_data
-                T_data = LineInput(KIHON_IN) : TextBox7.Text = T_data
-                T_data = LineInput(KIHON_IN) : TextBox8.Text = T_data
-                T_data = LineInput(KIHON_IN) : Combobox2.SelectedIndex = CInt(Val(T_data))
-                T_data = LineInput(KIHON_IN) : Combobox3.SelectedIndex = CInt(Val(T_data))
-                T_data = LineInput(KIHON_IN) : NumericUpDown1.Value = CDec(Val(T_data))
-                T_data = LineInput(KIHON_IN) : NumericUpDown2.Value = CDec(Val(T_data))
+                TextBox1.Text = LineInput(KIHON_IN)
+                TextBox2.Text = LineInput(KIHON_IN)
+                TextBox3.Text = LineInput(KIHON_IN)
+                TextBox4.Text = LineInput(KIHON_IN)
+                TextBox5.Text = LineInput(KIHON_IN)
+                TextBox7.Text = LineInput(KIHON_IN)
+                TextBox8.Text = LineInput(KIHON_IN)
+                Combobox2.SelectedIndex = CInt(Val(LineInput(KIHON_IN)))
+                Combobox3.SelectedIndex = CInt(Val(LineInput(KIHON_IN)))
+                NumericUpDown1.Value = CDec(Val(LineInput(KIHON_IN)))
+                NumericUpDown2.Value = CDec(Val(LineInput(KIHON_IN)))
 
 
             Catch ex As IO.EndOfStreamException
