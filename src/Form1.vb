@@ -482,23 +482,8 @@ Public Class Form1
                          dblKakudo As Double, strText As String, _
                          dblMojiType As Double, intKiten As Integer, _
                          intMode As Integer)
-        Dim DF1 As Double
-
-        Dim wwk(1) As Double
-        Dim ten(1) As Double
-        Dim tanX(1) As Double
         Dim tanchou As Double
         Dim AX(1) As Double         '20150330追加 
-
-
-        DF1 = 1.0#
-        ten(0) = dblXp
-        ten(1) = dblYp
-
-        tanX(0) = dblkitenX
-        tanX(1) = dblKitenY
-        wwk(0) = dblkitenX
-        wwk(1) = dblKitenY
 
 
         ' Each label writes three lines in this order: cc with the base point index, cn with the
